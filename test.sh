@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# Builds everything, then runs all tests on a display of their own (Xvfb), which it ends after.
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build All.slnx
+display=90
+while [ -e /tmp/.X$display-lock ]; do display=$((display + 1)); done
+Xvfb :$display -screen 0 1280x1024x24 >/dev/null 2>&1 &
+xvfb=$!
+trap 'kill $xvfb' EXIT
+sleep 1
+cd tests/bin/Debug/net48
+DISPLAY=:$display mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net452/xunit.console.exe" Tests.dll
