@@ -10,4 +10,6 @@ xvfb=$!
 trap 'kill $xvfb' EXIT
 sleep 1
 cd tests/bin/Debug/net48
-DISPLAY=:$display mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net452/xunit.console.exe" Tests.dll
+# The runner sits beside the programs, so that Application.StartupPath is their folder.
+cp "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net452/* .
+DISPLAY=:$display mono xunit.console.exe Tests.dll
