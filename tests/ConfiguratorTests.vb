@@ -62,7 +62,7 @@ Public Class ConfiguratorTests
         Dim target As String = Path.Combine(folder, "dash.xbx")
 
         Using answers As New Dialogs(Sub(f)
-                                         Dialogs.All(Of ComboBox)(f).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = target
+                                         Dialogs.NameBox(f).Text = target
                                          Dialogs.Press("Cancel")(f)
                                      End Sub, Dialogs.Press("OK"))
             form.btnWrite.PerformClick()

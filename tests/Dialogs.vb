@@ -24,6 +24,7 @@ Public Class Dialogs
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.Modal AndAlso f.Visible AndAlso Not handled.Contains(f) Then
                 handled.Add(f)
+                AddHandler f.VisibleChanged, AddressOf Hidden
                 Dim field As FieldInfo = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 Seen.Add(f.Text & ": " & If(field Is Nothing, "", CStr(field.GetValue(f))))
                 Dim stp As Action(Of Form) = If(steps.Count > 0, steps.Dequeue(), Sub(w) w.Close())
@@ -31,6 +32,15 @@ Public Class Dialogs
                 f.BeginInvoke(stp, f)
             End If
         Next
+    End Sub
+
+    ''' <summary>A file or colour dialog shown again is the same window, to be answered again.</summary>
+    Private Sub Hidden(ByVal sender As Object, ByVal e As EventArgs)
+        Dim f As Form = DirectCast(sender, Form)
+        If Not f.Visible Then
+            handled.Remove(f)
+            RemoveHandler f.VisibleChanged, AddressOf Hidden
+        End If
     End Sub
 
     ''' <summary>Clicks the button with this text.</summary>
@@ -41,10 +51,31 @@ Public Class Dialogs
     ''' <summary>Types a path into a file dialog's name box and clicks Save or Open.</summary>
     Public Shared Function FileName(ByVal path As String, Optional ByVal button As String = "Save") As Action(Of Form)
         Return Sub(f)
-                   All(Of ComboBox)(f).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                   NameBox(f).Text = path
                    Press(button)(f)
+
                End Sub
     End Function
+
+    ''' <summary>The name box of a file dialog: the box beside "File name:".</summary>
+    Public Shared Function NameBox(ByVal dialog As Form) As ComboBox
+        Dim label As Label = All(Of Label)(dialog).Single(Function(l) l.Text = "File name:")
+        Return All(Of ComboBox)(dialog).OrderBy(Function(c) Math.Abs(c.Top - label.Top)).First()
+    End Function
+
+    ''' <summary>Raises a control's event as the user's mouse does: OnClick, OnDoubleClick, OnMouseMove.</summary>
+    Public Shared Sub Raise(ByVal control As Control, ByVal onEvent As String, Optional ByVal e As EventArgs = Nothing)
+        GetType(Control).GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Lets the windows run for a while, their timers too.</summary>
+    Public Shared Sub Pump(ByVal milliseconds As Integer)
+        Dim until As DateTime = DateTime.Now.AddMilliseconds(milliseconds)
+        Do While DateTime.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop
+    End Sub
 
     Public Shared Function All(Of T As Control)(ByVal parent As Control) As List(Of T)
         Dim found As New List(Of T)

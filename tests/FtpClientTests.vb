@@ -1,6 +1,5 @@
 Imports System.Globalization
 Imports System.IO
-Imports System.Reflection
 Imports UnleashXToolbox
 Imports Xceed.Ftp
 
@@ -67,10 +66,6 @@ Public Class FtpClientTests
     Private Shared Function Names(ByVal list As ListView) As String()
         Return list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).OrderBy(Function(s) s).ToArray()
     End Function
-
-    Private Shared Sub DoubleClick(ByVal control As Control)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
-    End Sub
 
     ''' <summary>Selects a local folder as a user would: the drive, then each folder below it, each
     ''' shown by expanding the one above.</summary>
@@ -176,11 +171,11 @@ Public Class FtpClientTests
         ' A double-click on a folder or a link in the list opens it.
         client.trvRemoteDir.SelectedNode = client.trvRemoteDir.Nodes(0)
         Choose(client.lsvRemoteFiles, "link")
-        DoubleClick(client.lsvRemoteFiles)
+        Dialogs.Raise(client.lsvRemoteFiles, "OnDoubleClick")
         Assert.Equal("link", client.trvRemoteDir.SelectedNode.Text)
         Assert.Equal({"deep", "inner.txt"}, Names(client.lsvRemoteFiles))
         Choose(client.lsvRemoteFiles, "deep")
-        DoubleClick(client.lsvRemoteFiles)
+        Dialogs.Raise(client.lsvRemoteFiles, "OnDoubleClick")
         Assert.Equal({"low.txt"}, Names(client.lsvRemoteFiles))
     End Sub
 
@@ -209,7 +204,7 @@ Public Class FtpClientTests
         File.WriteAllText(Path.Combine(server.Root, "docs", "inner.txt"), "changed")
         client.trvRemoteDir.SelectedNode = RemoteNode("docs")
         Choose(client.lsvRemoteFiles, "inner.txt")
-        DoubleClick(client.lsvRemoteFiles)
+        Dialogs.Raise(client.lsvRemoteFiles, "OnDoubleClick")
         Assert.Equal("changed", File.ReadAllText(Path.Combine(local, "inner.txt")))
     End Sub
 
@@ -231,7 +226,7 @@ Public Class FtpClientTests
         ' The menu, and a double-click on a file, send into the remote current folder.
         client.trvRemoteDir.SelectedNode = RemoteNode("docs")
         Choose(client.lsvLocalFiles, "one.txt")
-        DoubleClick(client.lsvLocalFiles)
+        Dialogs.Raise(client.lsvLocalFiles, "OnDoubleClick")
         Assert.Equal("one", File.ReadAllText(Path.Combine(server.Root, "docs", "one.txt")))
         Choose(client.lsvLocalFiles, "up.txt")
         client.mnuLocalTransfer.PerformClick()

@@ -11,6 +11,24 @@ Public Class frmOptions
     ''' </summary>
     Sub frmOptions_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.imgLogo.Image = System.Drawing.Image.FromFile(ActiveSkinPath & "logo.jpg")
+        ' The skins are the folders in the skins folder beside the exe.
+        For Each skinFolder As String In System.IO.Directory.GetDirectories(System.IO.Path.Combine(Application.StartupPath, "skins"))
+            lstSkins.Items.Add(System.IO.Path.GetFileName(skinFolder))
+        Next
+    End Sub
+#End Region
+
+#Region "Button events"
+
+    ''' <summary>
+    ''' Windows opened after this load the selected skin's art; with nothing selected the active
+    ''' skin stays.
+    ''' </summary>
+    Sub btnActivateSkin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnActivateSkin.Click
+        If lstSkins.SelectedIndex >= 0 Then
+            ActiveSkin = lstSkins.SelectedItem
+            ActiveSkinPath = System.IO.Path.Combine(Application.StartupPath, "skins", ActiveSkin) & System.IO.Path.DirectorySeparatorChar
+        End If
     End Sub
 #End Region
 

@@ -43,7 +43,7 @@ Partial Class frmSkinPreview
         'ttMousePos
         '
         Me.ttMousePos.AutomaticDelay = 0
-        Me.ttMousePos.AutoPopDelay = 0
+        Me.ttMousePos.AutoPopDelay = 32767
         Me.ttMousePos.InitialDelay = 1
         Me.ttMousePos.ReshowDelay = 1
         Me.ttMousePos.ShowAlways = True

@@ -93,29 +93,29 @@ Public Class frmSkinStudio
                 ' The version is held as a Double, so "1.0" is written out as "1" and "1.50" as
                 ' "1.5".
                 Version = CDbl(txtVersion.Text)
-                If IO.File.Exists(Application.StartupPath & "\temp\bg.jpg") Then
+                If IO.File.Exists(Application.StartupPath & "/temp/bg.jpg") Then
                     ' File.Copy without an overwrite flag throws if the target already exists. The
                     ' same applies to every copy in this block.
-                    IO.File.Copy(Application.StartupPath & "\temp\bg.jpg", SkinSavePath & "\bg.jpg")
+                    IO.File.Copy(Application.StartupPath & "/temp/bg.jpg", SkinSavePath & "/bg.jpg")
                 End If
-                If IO.File.Exists(Application.StartupPath & "\temp\fmbg.jpg") Then
-                    IO.File.Copy(Application.StartupPath & "\temp\fmbg.jpg", SkinSavePath & "\fmbg.jpg")
+                If IO.File.Exists(Application.StartupPath & "/temp/fmbg.jpg") Then
+                    IO.File.Copy(Application.StartupPath & "/temp/fmbg.jpg", SkinSavePath & "/fmbg.jpg")
                 End If
-                If IO.File.Exists(Application.StartupPath & "\temp\ls.jpg") Then
-                    IO.File.Copy(Application.StartupPath & "\temp\ls.jpg", SkinSavePath & "\ls.jpg")
+                If IO.File.Exists(Application.StartupPath & "/temp/ls.jpg") Then
+                    IO.File.Copy(Application.StartupPath & "/temp/ls.jpg", SkinSavePath & "/ls.jpg")
                 End If
                 ' "null" means no font was chosen, and the font elements below are only written
                 ' when one was picked. bg.jpg, fmbg.jpg and ls.jpg are referenced whether or not
                 ' they were copied.
                 If menfont <> "null" And IO.File.Exists(menfont) Then
-                    IO.File.Copy(menfont, SkinSavePath & "\menu.xpr")
+                    IO.File.Copy(menfont, SkinSavePath & "/menu.xpr")
                 End If
                 If NfoFont <> "null" And IO.File.Exists(NfoFont) Then
-                    IO.File.Copy(NfoFont, SkinSavePath & "\info.xpr")
+                    IO.File.Copy(NfoFont, SkinSavePath & "/info.xpr")
                 End If
 
                 Dim SkinFile As IO.TextWriter
-                SkinFile = IO.File.CreateText(SkinSavePath & "\skin.xml")
+                SkinFile = IO.File.CreateText(SkinSavePath & "/skin.xml")
                 SkinFile.WriteLine("<Skin Name=" & Chr(34) & SkinName & Chr(34) & ">")
                 SkinFile.WriteLine("<Information>")
                 SkinFile.WriteLine("<Author>" & Author & "</Author>")
@@ -175,21 +175,21 @@ Public Class frmSkinStudio
             SkinName = InputBox("Please enter a name for your skin.", "Name")
             txtSName.ReadOnly = True
         End If
-        If Not IO.Directory.Exists("C:\UnleashXSkins\") Then
-            IO.Directory.CreateDirectory("C:\UnleashXSkins\")
+        If Not IO.Directory.Exists("C:/UnleashXSkins/") Then
+            IO.Directory.CreateDirectory("C:/UnleashXSkins/")
         End If
         ' Images are copied under C:\UnleashXSkins\<SkinName>, not into the folder picked when the
         ' skin is made.
-        If Not IO.Directory.Exists("C:\UnleashXSkins\" & SkinName) Then
-            IO.Directory.CreateDirectory("C:\UnleashXSkins\" & SkinName)
+        If Not IO.Directory.Exists("C:/UnleashXSkins/" & SkinName) Then
+            IO.Directory.CreateDirectory("C:/UnleashXSkins/" & SkinName)
         End If
         If IO.File.Exists(txtImg.Text) Then
             ' File.Copy does not overwrite, so an earlier image with the same number is removed
             ' first.
-            If IO.File.Exists("C:\UnleashXSkins\" & SkinName & "\img" & pix & ".png") Then
-                IO.File.Delete("C:\UnleashXSkins\" & SkinName & "\img" & pix & ".png")
+            If IO.File.Exists("C:/UnleashXSkins/" & SkinName & "/img" & pix & ".png") Then
+                IO.File.Delete("C:/UnleashXSkins/" & SkinName & "/img" & pix & ".png")
             End If
-            IO.File.Copy(txtImg.Text, "C:\UnleashXSkins\" & SkinName & "\img" & pix & ".png")
+            IO.File.Copy(txtImg.Text, "C:/UnleashXSkins/" & SkinName & "/img" & pix & ".png")
             ' imgx, imgy, imgw and imgh keep their last values from btnImgPos_Click, or 0 if it
             ' was never used.
             lstImg.Items.Add("<Image Opacity=" & Chr(34) & txtImgO.Text & Chr(34) & " Top=" & Chr(34) & imgy & Chr(34) & " Left=" & Chr(34) & imgx & Chr(34) & " Width=" & Chr(34) & imgw & Chr(34) & " Height=" & Chr(34) & imgh & Chr(34) & ">img" & pix & ".png" & "</Image>")
@@ -244,7 +244,7 @@ Public Class frmSkinStudio
         ofdSkin.Filter = "PNG Images|*.png|JPG Images|*.jpg"
         If ofdSkin.ShowDialog = DialogResult.OK Then
             Dim OpenFM As New Bitmap(ofdSkin.FileName)
-            OpenFM.Save(Application.StartupPath & "\temp\fmbg.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            OpenFM.Save(Application.StartupPath & "/temp/fmbg.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
         End If
     End Sub
 
@@ -308,7 +308,7 @@ Public Class frmSkinStudio
             ' Scales to 640x480, the same range the position and size boxes are clamped to. File
             ' manager and loading images are saved at their original size.
             OpenBG = OpenBG.GetThumbnailImage(640, 480, Nothing, Nothing)
-            OpenBG.Save(Application.StartupPath & "\temp\bg.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            OpenBG.Save(Application.StartupPath & "/temp/bg.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             frmSkinPreview.DefInstance.imgPreview.Image = OpenBG
         End If
     End Sub
@@ -328,7 +328,7 @@ Public Class frmSkinStudio
         ofdSkin.Filter = "PNG Images|*.png|JPG Images|*.jpg"
         If ofdSkin.ShowDialog = DialogResult.OK Then
             Dim OpenBG As New Bitmap(ofdSkin.FileName)
-            OpenBG.Save(Application.StartupPath & "\temp\ls.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            OpenBG.Save(Application.StartupPath & "/temp/ls.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
         End If
     End Sub
 
@@ -424,7 +424,62 @@ Public Class frmSkinStudio
         ofdSkin.Title = "Load Skin.XML"
         If ofdSkin.ShowDialog = DialogResult.OK Then
             Dim XR As New Xml.XmlTextReader(ofdSkin.FileName)
-
+            ' Puts back what btnMake_Click writes from, so that Make Skin writes the same skin again.
+            lstItems.Items.Clear()
+            lstImg.Items.Clear()
+            Do While XR.Read()
+                If XR.NodeType = Xml.XmlNodeType.Element Then
+                    Select Case XR.Name
+                        Case "Skin"
+                            txtSName.Text = XR.GetAttribute("Name")
+                        Case "Author"
+                            txtAuthor.Text = XR.ReadString()
+                        Case "Version"
+                            txtVersion.Text = XR.ReadString()
+                        Case "Main"
+                            chkGlobe.Checked = CBool(XR.GetAttribute("globe"))
+                            chkOrb.Checked = CBool(XR.GetAttribute("Orb"))
+                        Case "Background"
+                            ' Only the main background has EnableAudio.
+                            If XR.GetAttribute("EnableAudio") IsNot Nothing Then
+                                chkBGAudio.Checked = CBool(XR.GetAttribute("EnableAudio"))
+                            End If
+                        Case "Menu"
+                            chkSmooth.Checked = CBool(XR.GetAttribute("smooth"))
+                            chkArrows.Checked = CBool(XR.GetAttribute("ShowArrows"))
+                            chkIcon.Checked = CBool(XR.GetAttribute("ShowIcon"))
+                            chkrotate.Checked = CBool(XR.GetAttribute("Rotate"))
+                        Case "Position"
+                            MenPosX = CInt(XR.GetAttribute("left"))
+                            MenPosY = CInt(XR.GetAttribute("Top"))
+                            MenWidth = CInt(XR.GetAttribute("Width"))
+                            MenHeight = CInt(XR.GetAttribute("Height"))
+                        Case "Preview"
+                            chkVidAudio.Checked = CBool(XR.GetAttribute("EnableAudio"))
+                            VidPosX = CInt(XR.GetAttribute("left"))
+                            VidPosY = CInt(XR.GetAttribute("Top"))
+                            VidWidth = CInt(XR.GetAttribute("Width"))
+                            VidHeight = CInt(XR.GetAttribute("Height"))
+                        Case "Text"
+                            lstItems.Items.Add("<Text Left=" & Chr(34) & XR.GetAttribute("Left") & Chr(34) & " Top=" & Chr(34) & XR.GetAttribute("Top") & Chr(34) & " Align=" & Chr(34) & XR.GetAttribute("Align") & Chr(34) & " Color=" & Chr(34) & XR.GetAttribute("Color") & Chr(34) & " Source=" & Chr(34) & XR.GetAttribute("Source") & Chr(34) & "></Text>")
+                        Case "Image"
+                            If XR.GetAttribute("Source") = "GameIcon" Then
+                                iconposx = CInt(XR.GetAttribute("Left"))
+                                iconposy = CInt(XR.GetAttribute("Top"))
+                                iconwidth = CInt(XR.GetAttribute("width"))
+                                iconheight = CInt(XR.GetAttribute("Height"))
+                            ElseIf XR.GetAttribute("Source") Is Nothing Then
+                                lstImg.Items.Add("<Image Opacity=" & Chr(34) & XR.GetAttribute("Opacity") & Chr(34) & " Top=" & Chr(34) & XR.GetAttribute("Top") & Chr(34) & " Left=" & Chr(34) & XR.GetAttribute("Left") & Chr(34) & " Width=" & Chr(34) & XR.GetAttribute("Width") & Chr(34) & " Height=" & Chr(34) & XR.GetAttribute("Height") & Chr(34) & ">" & XR.ReadString() & "</Image>")
+                            End If
+                        Case "LoadingScreen"
+                            chkLs.Checked = CBool(XR.GetAttribute("ShowInfo"))
+                        Case "MENU_TEXTCOLOR"
+                            MenTxtColor = XR.ReadString()
+                        Case "MENU_ACTIVETEXTCOLOR"
+                            MenATxtColor = XR.ReadString()
+                    End Select
+                End If
+            Loop
             XR.Close()
         End If
     End Sub
