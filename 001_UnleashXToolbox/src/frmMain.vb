@@ -17,8 +17,7 @@ Public Class frmMain
     ''' folder beside the exe that Skin Studio saves into; returns the main window.
     ''' </summary>
     Public Shared Function Start() As frmMain
-        modVariables.ActiveSkin = "Default"
-        modVariables.ActiveSkinPath = System.IO.Path.Combine(Application.StartupPath, "skins", modVariables.ActiveSkin) & System.IO.Path.DirectorySeparatorChar
+        modVariables.ActivateSkin("Default")
         System.IO.Directory.CreateDirectory(System.IO.Path.Combine(Application.StartupPath, "temp"))
         Return New frmMain
     End Function

@@ -26,8 +26,7 @@ Public Class frmOptions
     ''' </summary>
     Sub btnActivateSkin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnActivateSkin.Click
         If lstSkins.SelectedIndex >= 0 Then
-            ActiveSkin = lstSkins.SelectedItem
-            ActiveSkinPath = System.IO.Path.Combine(Application.StartupPath, "skins", ActiveSkin) & System.IO.Path.DirectorySeparatorChar
+            ActivateSkin(lstSkins.SelectedItem)
         End If
     End Sub
 #End Region

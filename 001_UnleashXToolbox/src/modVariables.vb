@@ -7,4 +7,12 @@ Module modVariables
     Public ActiveSkinPath As String
     Public SkinSavePath As String
 
+    ''' <summary>
+    ''' Makes the named skin, a folder in the skins folder beside the exe, the active one.
+    ''' </summary>
+    Public Sub ActivateSkin(ByVal name As String)
+        ActiveSkin = name
+        ActiveSkinPath = System.IO.Path.Combine(Application.StartupPath, "skins", name) & System.IO.Path.DirectorySeparatorChar
+    End Sub
+
 End Module

@@ -173,14 +173,7 @@ Namespace Ftp
         Public Sub SendMultipleFiles(ByVal localMask As String, ByVal recursive As Boolean, ByVal createFolders As Boolean)
             Dim mask As String = LocalPath(localMask)
             Transfer(FtpClientState.SendingMultipleFiles,
-                Sub()
-                    Dim back As String = CurrentFolder()
-                    Try
-                        StoreFolder(Path.GetDirectoryName(mask), Path.GetFileName(mask), recursive, createFolders)
-                    Finally
-                        If Connected Then SendCommand("CWD " & back, 2)
-                    End Try
-                End Sub)
+                Sub() KeepingFolder(Sub() StoreFolder(Path.GetDirectoryName(mask), Path.GetFileName(mask), recursive, createFolders)))
         End Sub
 
         ''' <summary>
@@ -193,19 +186,15 @@ Namespace Ftp
             Dim remoteFolder As String = If(slash < 0, "", mask.Substring(0, slash))
             Dim target As String = LocalPath(localFolder)
             Transfer(FtpClientState.ReceivingMultipleFiles,
-                Sub()
-                    Dim back As String = CurrentFolder()
-                    Try
+                Sub() KeepingFolder(
+                    Sub()
                         If remoteFolder <> "" Then
                             SendCommand("CWD " & remoteFolder, 2)
                             target = Path.Combine(target, remoteFolder.Substring(remoteFolder.LastIndexOf("/"c) + 1))
                             Directory.CreateDirectory(target)
                         End If
                         RetrieveFolder(mask.Substring(slash + 1), target, recursive, createFolders)
-                    Finally
-                        If Connected Then SendCommand("CWD " & back, 2)
-                    End Try
-                End Sub)
+                    End Sub))
         End Sub
 
 #End Region
@@ -249,11 +238,16 @@ Namespace Ftp
 
         ''' <summary>Sends a command and reads its reply, which must start with one of the digits.</summary>
         Private Function SendCommand(ByVal command As String, ByVal ParamArray expected As Integer()) As FtpReply
+            Send(command)
+            Return Expect(ReadReply(), expected)
+        End Function
+
+        ''' <summary>Sends a command without reading its reply.</summary>
+        Private Sub Send(ByVal command As String)
             Dim bytes As Byte() = Encoding.UTF8.GetBytes(command & vbCrLf)
             m_control.GetStream().Write(bytes, 0, bytes.Length)
             RaiseEvent CommandSent(Me, New CommandSentEventArgs(command))
-            Return Expect(ReadReply(), expected)
-        End Function
+        End Sub
 
         Private Function Expect(ByVal reply As FtpReply, ByVal ParamArray expected As Integer()) As FtpReply
             If expected.Length > 0 AndAlso Array.IndexOf(expected, reply.Code \ 100) < 0 Then
@@ -304,6 +298,16 @@ Namespace Ftp
             End If
         End Sub
 
+        ''' <summary>Runs work that changes the current folder, then goes back to the folder before it.</summary>
+        Private Sub KeepingFolder(ByVal work As Action)
+            Dim back As String = CurrentFolder()
+            Try
+                work()
+            Finally
+                If Connected Then SendCommand("CWD " & back, 2)
+            End Try
+        End Sub
+
         Private Function CurrentFolder() As String
             ' 257 "/the/folder" is the current directory; a quote in the name is doubled.
             Dim text As String = SendCommand("PWD", 2).Lines(0)
@@ -314,19 +318,17 @@ Namespace Ftp
 
         Private Sub RemoveFolder(ByVal folderName As String, ByVal recursive As Boolean)
             If recursive Then
-                Dim back As String = CurrentFolder()
-                SendCommand("CWD " & folderName, 2)
-                Try
-                    For Each item As FtpItemInfo In List()
-                        If item.Type = FtpItemType.Folder Then
-                            If item.Name <> "." AndAlso item.Name <> ".." Then RemoveFolder(item.Name, True)
-                        Else
-                            SendCommand("DELE " & item.Name, 2)
-                        End If
-                    Next
-                Finally
-                    SendCommand("CWD " & back, 2)
-                End Try
+                KeepingFolder(
+                    Sub()
+                        SendCommand("CWD " & folderName, 2)
+                        For Each item As FtpItemInfo In List()
+                            If item.Type = FtpItemType.Folder Then
+                                If item.Name <> "." AndAlso item.Name <> ".." Then RemoveFolder(item.Name, True)
+                            Else
+                                SendCommand("DELE " & item.Name, 2)
+                            End If
+                        Next
+                    End Sub)
             End If
             SendCommand("RMD " & folderName, 2)
         End Sub
@@ -484,9 +486,7 @@ Namespace Ftp
         ''' </summary>
         Private Sub AbortData(ByVal data As TcpClient)
             m_abortRequested = False
-            Dim bytes As Byte() = Encoding.ASCII.GetBytes("ABOR" & vbCrLf)
-            m_control.GetStream().Write(bytes, 0, bytes.Length)
-            RaiseEvent CommandSent(Me, New CommandSentEventArgs("ABOR"))
+            Send("ABOR")
             data.Close()
             If ReadReply().Code <> 225 Then ReadReply()
             Throw New OperationCanceledException("The transfer was aborted.")
