@@ -58,17 +58,6 @@ Public Class SkinStudioTests
         button.PerformClick()
     End Sub
 
-    ''' <summary>Gives the preview the X input focus, as a window manager does for the window clicked.</summary>
-    Private Sub FocusPreview()
-        Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
-        XSetInputFocus(display, preview.Handle, 2, IntPtr.Zero)
-        XCloseDisplay(display)
-    End Sub
-
-    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
-    Private Declare Function XSetInputFocus Lib "libX11.so.6" (ByVal display As IntPtr, ByVal window As IntPtr, ByVal revertTo As Integer, ByVal time As IntPtr) As Integer
-    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal display As IntPtr) As Integer
-
     Private Sub SetAllAreas()
         SetArea(10, 20, 300, 200)
         Click(studio.btnMenPos)
@@ -102,23 +91,25 @@ Public Class SkinStudioTests
 
     <Fact>
     Public Sub ADragOnThePreviewFillsPositionAndSizeAt640By480()
-        Click(studio.btnNoDock)
-        preview.Location = New Point(100, 100)
-        preview.ClientSize = New Size(480, 360)
         Dialogs.Pump(100)
-        FocusPreview()
+        Dim box As PictureBox = preview.imgPreview
         Dim move As Action(Of Integer, Integer) = Sub(x, y)
-                                                      Cursor.Position = New Point(x, y)
-                                                      Dialogs.Raise(preview.imgPreview, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
+                                                      Cursor.Position = box.PointToScreen(New Point(x, y))
+                                                      Dialogs.Raise(box, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 0))
                                                   End Sub
-        ' The box shows the 640x480 start image at 480x360: a third more in image pixels.
-        move(preview.Left + 123, preview.Top + 114)
-        move(preview.Left + 123, preview.Top + 114)
-        Dialogs.Raise(preview.imgPreview, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-        move(preview.Left + 363, preview.Top + 294)
-        Dialogs.Raise(preview.imgPreview, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        ' From a quarter to three quarters of the box, at whatever size the program shows it.
+        move(box.Width \ 4, box.Height \ 4)
+        move(box.Width \ 4, box.Height \ 4)
+        Dialogs.Raise(box, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        move(box.Width * 3 \ 4, box.Height * 3 \ 4)
+        Dialogs.Raise(box, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
 
-        Assert.Equal({"159", "119", "320", "240"}, {studio.txtPosX.Text, studio.txtPosY.Text, studio.txtW.Text, studio.txtH.Text})
+        ' Whole box pixels are a little more than one pixel of 640x480 each.
+        Dim wanted As Integer() = {160, 120, 320, 240}
+        Dim made As String() = {studio.txtPosX.Text, studio.txtPosY.Text, studio.txtW.Text, studio.txtH.Text}
+        For i As Integer = 0 To 3
+            Assert.InRange(CInt(made(i)), wanted(i) - 2, wanted(i) + 2)
+        Next
     End Sub
 
     <Fact>
@@ -154,11 +145,6 @@ Public Class SkinStudioTests
     <Fact>
     Public Sub TextItemsNeedPositionColorAndString()
         studio.txtText.Text = "Time"
-        Using answers As New Dialogs()
-            Click(studio.btnAdd)
-            Assert.Equal({"Missing Information: You must give the position, color, and string"}, answers.Seen)
-        End Using
-
         ' Blue's hex value keeps its leading zeros.
         Using answers As New Dialogs(PickColor(Color.Blue))
             Click(studio.btnColor)
@@ -167,6 +153,14 @@ Public Class SkinStudioTests
         Assert.Equal(Color.Blue.ToArgb(), studio.txtColor.BackColor.ToArgb())
         SetArea(30, 40, 0, 0)
         studio.ComboBox1.Text = "Center"
+        studio.txtPosX.Text = ""
+        Using answers As New Dialogs()
+            Click(studio.btnAdd)
+            Assert.Equal({"Missing Information: You must give the position, color, and string"}, answers.Seen)
+        End Using
+        Assert.Empty(studio.lstItems.Items)
+
+        studio.txtPosX.Text = "30"
         Click(studio.btnAdd)
         Assert.Equal({"<Text Left=""30"" Top=""40"" Align=""Center"" Color=""0xFF0000FF"" Source=""Time""></Text>"}, studio.lstItems.Items.Cast(Of String))
 
@@ -270,10 +264,10 @@ Public Class SkinStudioTests
     Public Sub LoadSkinThenMakeSkinWritesTheSameSkin()
         Dim skin As String() = {"<Skin Name=""Loaded"">", "<Information>", "<Author>Someone</Author>",
                                 "<Copyright>" & Today.Year & " Skinned by Robin Sample</Copyright>", "<Version>2.5</Version>", "</Information>",
-                                "<Main globe=""True"" Orb=""False"">", "<Background EnableAudio=""False"">bg.jpg</Background>",
+                                "<Main globe=""True"" Orb=""False"">", "<InfoFont>info.xpr</InfoFont>", "<Background EnableAudio=""False"">bg.jpg</Background>",
                                 "<Menu smooth=""True"" ShowArrows=""False"" ShowIcon=""True"" Rotate=""True"">",
                                 "<Position left=""1"" Top=""2"" Width=""3"" Height=""4"" />",
-                                "<Preview EnableAudio=""True"" left=""5"" Top=""6"" Width=""7"" Height=""8"" />", "</Menu>",
+                                "<Preview EnableAudio=""True"" left=""5"" Top=""6"" Width=""7"" Height=""8"" />", "<Font>menu.xpr</Font>", "</Menu>",
                                 "<Text Left=""9"" Top=""10"" Align=""Right"" Color=""0xFF00FF00"" Source=""Time""></Text>",
                                 "<Text Left=""11"" Top=""12"" Align=""Left"" Color=""0xFF000000"" Source=""Date""></Text>",
                                 "<Image Opacity=""50"" Top=""13"" Left=""14"" Width=""15"" Height=""16"">img0.png</Image>",
@@ -284,6 +278,8 @@ Public Class SkinStudioTests
                                 "</ColorScheme>", "</Skin>"}
         Dim loaded As String = Path.Combine(folder, "skin.xml")
         File.WriteAllLines(loaded, skin)
+        File.WriteAllText(Path.Combine(folder, "info.xpr"), "info")
+        File.WriteAllText(Path.Combine(folder, "menu.xpr"), "menu")
         Dim target As String = Path.Combine(folder, "again")
 
         Using answers As New Dialogs(Dialogs.FileName(loaded, "Open"), SaveTo(target))
@@ -293,6 +289,7 @@ Public Class SkinStudioTests
         End Using
 
         Assert.Equal(skin, File.ReadAllLines(Path.Combine(target, "skin.xml")))
+        Assert.Equal({"info", "menu"}, {File.ReadAllText(Path.Combine(target, "info.xpr")), File.ReadAllText(Path.Combine(target, "menu.xpr"))})
     End Sub
 
     <Fact>

@@ -45,23 +45,24 @@ Public Class frmSkinPreview
 
     Sub imgPreview_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles imgPreview.MouseUp
         Me.boMouseDown = False
-        ' Scales the 480x360 preview box to 640x480: a 240x180 selection gives 320 and 240.
-        frmSkinStudio.DefInstance.txtW.Text = CInt(recSelector.Width / 480 * 640)
-        frmSkinStudio.DefInstance.txtH.Text = CInt(recSelector.Height / 360 * 480)
+        ' Scales the preview box to 640x480: a selection of half the box's width and height gives
+        ' 320 and 240.
+        frmSkinStudio.DefInstance.txtW.Text = CInt(recSelector.Width / Me.imgPreview.Width * 640)
+        frmSkinStudio.DefInstance.txtH.Text = CInt(recSelector.Height / Me.imgPreview.Height * 480)
         Me.Refresh()
     End Sub
 
     Sub imgPreview_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles imgPreview.MouseMove
         On Error Resume Next
-        ' The math below reads ActiveForm, so moves are ignored until this form has focus.
+        ' Moves are ignored until this form has the focus.
         If Me.Focus = False Then Me.Focus() : Exit Sub
 
 
-        ' Maps the screen cursor to image pixels: with a 640-wide image in a 480-wide box, a
-        ' 120-pixel offset gives 160.
-        Me.ImageX = (CDbl(Me.imgPreview.Image.Width) / CDbl(Me.imgPreview.Width)) * (MousePosition.X - (System.Windows.Forms.Form.ActiveForm.Left + 3.5))
+        ' Maps the cursor's point in the box to image pixels: with a 640-wide image in a 480-wide
+        ' box, a 120-pixel offset gives 160.
+        Me.ImageX = (CDbl(Me.imgPreview.Image.Width) / CDbl(Me.imgPreview.Width)) * Me.imgPreview.PointToClient(MousePosition).X
 
-        Me.ImageY = (CDbl(Me.imgPreview.Image.Height) / CDbl(Me.imgPreview.Height)) * (MousePosition.Y - (System.Windows.Forms.Form.ActiveForm.Top + 24.5))
+        Me.ImageY = (CDbl(Me.imgPreview.Image.Height) / CDbl(Me.imgPreview.Height)) * Me.imgPreview.PointToClient(MousePosition).Y
 
         ttMousePos.SetToolTip(Me.imgPreview, "X: " & Me.ImageX & " Y: " & Me.ImageY)
 
@@ -99,9 +100,11 @@ Public Class frmSkinPreview
         recIcon.Y = recSelector.Y
 
         ' The label starts half the box size up and left of its corner: X 300 with width 100 gives
-        ' 250. Nothing drawn here survives a repaint.
-        Me.imgPreview.CreateGraphics.DrawString("Game Icon", New Font("Arial", 12), New SolidBrush(Color.White), CInt(recIcon.X - (recIcon.Width / 2)), CInt(recIcon.Y - recIcon.Height / 2))
-        Me.imgPreview.CreateGraphics.DrawRectangle(New Pen(Color.Black), Me.recIcon)
+        ' 250. It and the box are drawn in the picture box's own coordinates, where recIcon stands
+        ' on screen. Nothing drawn here survives a repaint.
+        Dim recDraw As Rectangle = Me.imgPreview.RectangleToClient(Me.recIcon)
+        Me.imgPreview.CreateGraphics.DrawString("Game Icon", New Font("Arial", 12), New SolidBrush(Color.White), CInt(recDraw.X - (recDraw.Width / 2)), CInt(recDraw.Y - recDraw.Height / 2))
+        Me.imgPreview.CreateGraphics.DrawRectangle(New Pen(Color.Black), recDraw)
     End Sub
 
 
@@ -122,8 +125,9 @@ Public Class frmSkinPreview
         recPreviewVideo.X = recSelector.X
         recPreviewVideo.Y = recSelector.Y
 
-        Me.imgPreview.CreateGraphics.DrawString("Preview Video", New Font("Arial", 12), New SolidBrush(Color.White), CInt(recPreviewVideo.X - (recPreviewVideo.Width / 2)), CInt(recPreviewVideo.Y - recPreviewVideo.Height / 2))
-        Me.imgPreview.CreateGraphics.DrawRectangle(New Pen(Color.Black), Me.recPreviewVideo)
+        Dim recDraw As Rectangle = Me.imgPreview.RectangleToClient(Me.recPreviewVideo)
+        Me.imgPreview.CreateGraphics.DrawString("Preview Video", New Font("Arial", 12), New SolidBrush(Color.White), CInt(recDraw.X - (recDraw.Width / 2)), CInt(recDraw.Y - recDraw.Height / 2))
+        Me.imgPreview.CreateGraphics.DrawRectangle(New Pen(Color.Black), recDraw)
     End Sub
 
 

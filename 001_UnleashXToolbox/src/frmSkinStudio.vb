@@ -34,11 +34,10 @@ Public Class frmSkinStudio
     End Sub
 
     Public Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        ' The preview is drawn from the current fields before the check below runs.
-        frmSkinPreview.DefInstance.DrawText(txtText.Text, txtBrush, CInt(txtPosX.Text), CInt(txtPosY.Text))
         ' txtHex is only filled by btnColor_Click, so a color must be picked before any item can
         ' be added.
         If txtPosX.Text <> "" And txtPosY.Text <> "" And txtHex.Text <> "" And txtText.Text <> "" And ComboBox1.Text <> "" Then
+            frmSkinPreview.DefInstance.DrawText(txtText.Text, txtBrush, CInt(txtPosX.Text), CInt(txtPosY.Text))
             ' This string is the exact line btnMake_Click later writes into skin.xml.
             lstItems.Items.Add("<Text Left=" & Chr(34) & txtPosX.Text & Chr(34) & " Top=" & Chr(34) & txtPosY.Text & Chr(34) & " Align=" & Chr(34) & ComboBox1.Text & Chr(34) & " Color=" & Chr(34) & txtHex.Text & Chr(34) & " Source=" & Chr(34) & txtText.Text & Chr(34) & "></Text>")
         Else
@@ -473,6 +472,13 @@ Public Class frmSkinStudio
                             End If
                         Case "LoadingScreen"
                             chkLs.Checked = CBool(XR.GetAttribute("ShowInfo"))
+                        Case "InfoFont"
+                            ' As chosen by hand: the font file in the loaded skin's folder.
+                            NfoFont = IO.Path.Combine(IO.Path.GetDirectoryName(ofdSkin.FileName), XR.ReadString())
+                            txtNfoFont.Text = NfoFont
+                        Case "Font"
+                            menfont = IO.Path.Combine(IO.Path.GetDirectoryName(ofdSkin.FileName), XR.ReadString())
+                            txtMenFont.Text = menfont
                         Case "MENU_TEXTCOLOR"
                             MenTxtColor = XR.ReadString()
                         Case "MENU_ACTIVETEXTCOLOR"
