@@ -109,6 +109,9 @@ Public Class frmFTPClient
 
     Public Sub mnuFileExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuFileExit.Click
 
+        ' Disconnecting first: under Mono, a DoEvents in the log handler while the Closing
+        ' handler disconnects swallows the exit, and the process stays with no window.
+        Disconnect()
         Application.Exit()
 
     End Sub
