@@ -257,6 +257,17 @@ Public Class FtpClientTests
         End Using
         Assert.True(File.Exists(Path.Combine(server.Root, "b.txt")))
 
+        ' A link is no folder: the folder attempt fails with its error box, the file attempt
+        ' removes the link, and the folder it points to keeps its files.
+        Choose(client.lsvRemoteFiles, "link")
+        Using answers As New Dialogs(Dialogs.Press("Yes"))
+            RemoteButton(client.btnRemoteDelete)
+            Assert.Equal(2, answers.Seen.Count)
+            Assert.StartsWith("Error: An error occured while deleting a folder.", answers.Seen(1))
+        End Using
+        Assert.False(Directory.Exists(Path.Combine(server.Root, "link")))
+        Assert.Equal({"deep", "inner.txt"}, Directory.GetFileSystemEntries(Path.Combine(server.Root, "docs")).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+
         Choose(client.lsvRemoteFiles, "b.txt", "docs")
         Using answers As New Dialogs(Dialogs.Press("Yes"))
             RemoteButton(client.btnRemoteDelete)
@@ -264,7 +275,7 @@ Public Class FtpClientTests
         End Using
         Assert.False(File.Exists(Path.Combine(server.Root, "b.txt")))
         Assert.False(Directory.Exists(Path.Combine(server.Root, "docs")))
-        Assert.Equal({"link", "made"}, Names(client.lsvRemoteFiles))
+        Assert.Equal({"made"}, Names(client.lsvRemoteFiles))
     End Sub
 
     <Fact>

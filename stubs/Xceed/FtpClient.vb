@@ -135,9 +135,16 @@ Namespace Ftp
             Run(FtpClientState.DeletingFile, Sub() SendCommand("DELE " & RemotePath(fileName), 2))
         End Sub
 
-        ''' <summary>Deletes a folder; a recursive delete empties it first.</summary>
+        ''' <summary>
+        ''' Deletes a folder; a recursive delete empties it first. A link that the current folder
+        ''' lists is no folder: it is not emptied, and the server refuses its RMD.
+        ''' </summary>
         Public Sub DeleteFolder(ByVal folderName As String, ByVal recursive As Boolean)
-            Run(FtpClientState.DeletingFolder, Sub() RemoveFolder(RemotePath(folderName), recursive))
+            Run(FtpClientState.DeletingFolder,
+                Sub()
+                    Dim isLink As Boolean = recursive AndAlso List().Exists(Function(item) item.Type = FtpItemType.Link AndAlso item.Name = folderName)
+                    RemoveFolder(RemotePath(folderName), recursive AndAlso Not isLink)
+                End Sub)
         End Sub
 
         Public Sub RenameFile(ByVal oldName As String, ByVal newName As String)
