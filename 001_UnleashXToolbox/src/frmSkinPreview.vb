@@ -100,8 +100,8 @@ Public Class frmSkinPreview
         recIcon.Y = recSelector.Y
 
         ' The label starts half the box size up and left of its corner: X 300 with width 100 gives
-        ' 250. It and the box are drawn in the picture box's own coordinates, where recIcon stands
-        ' on screen. Nothing drawn here survives a repaint.
+        ' 250. Label and box are drawn in the picture box's own coordinates, over the place that
+        ' recIcon covers on screen. Nothing drawn here survives a repaint.
         Dim recDraw As Rectangle = Me.imgPreview.RectangleToClient(Me.recIcon)
         Me.imgPreview.CreateGraphics.DrawString("Game Icon", New Font("Arial", 12), New SolidBrush(Color.White), CInt(recDraw.X - (recDraw.Width / 2)), CInt(recDraw.Y - recDraw.Height / 2))
         Me.imgPreview.CreateGraphics.DrawRectangle(New Pen(Color.Black), recDraw)
