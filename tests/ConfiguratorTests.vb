@@ -70,6 +70,13 @@ Public Class ConfiguratorTests
         End Using
 
         Assert.Empty(Directory.GetFiles(folder))
+
+        ' A count that is no number is refused before a file is chosen or opened.
+        form.cmbNbSections.Text = ""
+        Using answers As New Dialogs()
+            form.btnWrite.PerformClick()
+            Assert.Equal({"Error: You didn't give the number of sections"}, answers.Seen)
+        End Using
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

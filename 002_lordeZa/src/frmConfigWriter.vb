@@ -27,7 +27,10 @@ Public Class frmConfigWriter
         dlgSave.FileName = "*.xbx"
 
 
-        If dlgSave.ShowDialog = DialogResult.OK Then
+        ' The count is checked before any file is opened: the loop below converts it to an Integer.
+        If Not IsNumeric(cmbNbSections.Text) Then
+            MsgBox("You didn't give the number of sections", MsgBoxStyle.OKOnly, "Error")
+        ElseIf dlgSave.ShowDialog = DialogResult.OK Then
 
             ' OpenMode.Output creates the file or overwrites an existing one. File number 1 stays
             ' open until FileClose(1) below, so it cannot be opened again before then.
@@ -52,7 +55,7 @@ Public Class frmConfigWriter
             ' Sections are written from the highest number down to 1, and each header is numbered
             ' one lower than its text boxes. For example, a count of 4 writes [section3] with
             ' Section 4's boxes, then [section2], [section1] and [section0] with Section 1's
-            ' boxes. The combo box text must convert to an Integer. A count above 5 writes headers
+            ' boxes. The combo box text is a number, checked above. A count above 5 writes headers
             ' with no Title or Path lines, because no branch below matches.
             For INumSections = CType(cmbNbSections.Text, Integer) To 1 Step -1
                 PrintLine(1, "[section" & INumSections - 1 & "]")
