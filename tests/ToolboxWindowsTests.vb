@@ -65,6 +65,9 @@ Public Class ToolboxWindowsTests
         maker.txtFTPUsername.Text = "me"
         maker.txtSoundVolume.Text = "70"
         maker.txtFanSpeed.Text = "3"
+        ' Characters that XML gives a meaning to, in a text and in an attribute.
+        maker.txtBootPass.Text = "X&b<ox>"
+        maker.txtMusicPath.Text = """F:\R&B"""
         maker.rtfMenu.Text = "<Menu></Menu>"
         Dim target As String = Path.Combine(folder, "Config.xml")
 
@@ -73,7 +76,7 @@ Public Class ToolboxWindowsTests
             Assert.Equal({"Save Config.xml File: ", "Creation Successful!: Config.XML file created successfully at " & target}, answers.Seen)
         End Using
 
-        Assert.Equal({"<UnleashX>", "<Settings>", "<MSDashBoard>E:\dash.xbe</MSDashBoard>", "<Password MaxTries=""3"">Xbox</Password>",
+        Assert.Equal({"<UnleashX>", "<Settings>", "<MSDashBoard>E:\dash.xbe</MSDashBoard>", "<Password MaxTries=""3"">X&amp;b&lt;ox&gt;</Password>",
                       "<Network Enable=""Yes"" Type=""Static"">", "<IP>192.168.1.50</IP>", "<Subnet>255.255.255.0</Subnet>",
                       "<Gateway>192.168.0.1</Gateway>", "<DNS1>192.168.0.1</DNS1>", "<DNS2>192.168.0.7</DNS2>", "</Network>",
                       "<FTP Enable=""Yes"">", "<User>me</User>", "<Password>xbox</Password>", "<Port>21</Port>", "<MaxUsers>2</MaxUsers>",
@@ -82,11 +85,15 @@ Public Class ToolboxWindowsTests
                       "<URL>www.xbins.org/xbins.xml</URL>", "</Newsfeed>", "<Preference>", "<Games AutoLaunch=""Yes""/>",
                       "<DVD AutoLaunch=""Yes"">C:\xboxdash.xbe</DVD>", "<AudioCD AutoLaunch=""Yes"">C:\xboxdash.xbe</AudioCD>",
                       "<Data AutoLaunch=""Yes""></Data>", "<SoundVolume>70</SoundVolume>", "<MusicVolume>90</MusicVolume>",
-                      "<EnableSoundTrack Random=""True""  MusicPath=""F:\Music"">True</EnableSoundTrack>", "<UseFahrenheit>False</UseFahrenheit>",
+                      "<EnableSoundTrack Random=""True""  MusicPath=""F:\R&amp;B"">True</EnableSoundTrack>", "<UseFahrenheit>False</UseFahrenheit>",
                       "<SNTP Synchronize=""No"">192.168.1.1</SNTP>", "<Skin Path=""skins\""/>", "<FanSpeed>3</FanSpeed>",
                       "<ScreenSaver Wait=""60"" Type=""1"">", "<Text>My Xbox RuLeZ</Text>", "</ScreenSaver>", "<AutoTurnOff>0</AutoTurnOff> ",
                       "<EnableDriveF>True</EnableDriveF>", "<EnableDriveG>False</EnableDriveG>", "</Preference>", "</Settings>",
                       "<Menu></Menu>", "</UnleashX>"}, File.ReadAllLines(target))
+        Dim config As New Xml.XmlDocument
+        config.Load(target)
+        Assert.Equal("X&b<ox>", config.SelectSingleNode("/UnleashX/Settings/Password").InnerText)
+        Assert.Equal("F:\R&B", config.SelectSingleNode("//EnableSoundTrack/@MusicPath").Value)
 
         ' Cancel writes nothing.
         File.Delete(target)

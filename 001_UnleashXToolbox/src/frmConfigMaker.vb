@@ -28,28 +28,28 @@ Public Class frmConfigMaker
                 outf = File.CreateText(.FileName)
                 outf.WriteLine("<UnleashX>")
                 outf.WriteLine("<Settings>")
-                ' Field text is written verbatim with no XML escaping, so characters like < or &
-                ' reach the file unchanged.
-                outf.WriteLine("<MSDashBoard>" & Me.txtMsDash.Text & "</MSDashBoard>")
+                ' Field text goes through EscapeXml, so characters like < or & are written as
+                ' entities.
+                outf.WriteLine("<MSDashBoard>" & EscapeXml(Me.txtMsDash.Text) & "</MSDashBoard>")
                 ' Attribute values are concatenated as-is, so quote marks come only from the
                 ' control text itself; the defaults carry them, e.g. """3""" writes MaxTries="3".
-                outf.WriteLine("<Password MaxTries=" & txtBootPassMaxTries.Text & ">" & txtBootPass.Text & "</Password>")
-                outf.WriteLine("<Network Enable=" & Me.cmbNetEnable.Text & " Type=" & Me.cmbNetType.Text & ">")
-                outf.WriteLine("<IP>" & txtIP.Text & "</IP>")
-                outf.WriteLine("<Subnet>" & txtSubnet.Text & "</Subnet>")
-                outf.WriteLine("<Gateway>" & txtGateway.Text & "</Gateway>")
-                outf.WriteLine("<DNS1>" & txtDNS1.Text & "</DNS1>")
-                outf.WriteLine("<DNS2>" & txtDNS2.Text & "</DNS2>")
+                outf.WriteLine("<Password MaxTries=" & EscapeXml(txtBootPassMaxTries.Text) & ">" & EscapeXml(txtBootPass.Text) & "</Password>")
+                outf.WriteLine("<Network Enable=" & EscapeXml(Me.cmbNetEnable.Text) & " Type=" & EscapeXml(Me.cmbNetType.Text) & ">")
+                outf.WriteLine("<IP>" & EscapeXml(txtIP.Text) & "</IP>")
+                outf.WriteLine("<Subnet>" & EscapeXml(txtSubnet.Text) & "</Subnet>")
+                outf.WriteLine("<Gateway>" & EscapeXml(txtGateway.Text) & "</Gateway>")
+                outf.WriteLine("<DNS1>" & EscapeXml(txtDNS1.Text) & "</DNS1>")
+                outf.WriteLine("<DNS2>" & EscapeXml(txtDNS2.Text) & "</DNS2>")
                 outf.WriteLine("</Network>")
-                outf.WriteLine("<FTP Enable=" & Me.cmbFTPEnable.Text & ">")
-                outf.WriteLine("<User>" & txtFTPUsername.Text & "</User>")
-                outf.WriteLine("<Password>" & txtFTPPassword.Text & "</Password>")
-                outf.WriteLine("<Port>" & txtPort.Text & "</Port>")
-                outf.WriteLine("<MaxUsers>" & txtMaxUsers.Text & "</MaxUsers>")
-                outf.WriteLine("<AllowAnon>" & cmbAllowAnon.Text & "</AllowAnon>")
-                outf.WriteLine("<Greeting>" & txtGreeting.Text & "</Greeting>")
+                outf.WriteLine("<FTP Enable=" & EscapeXml(Me.cmbFTPEnable.Text) & ">")
+                outf.WriteLine("<User>" & EscapeXml(txtFTPUsername.Text) & "</User>")
+                outf.WriteLine("<Password>" & EscapeXml(txtFTPPassword.Text) & "</Password>")
+                outf.WriteLine("<Port>" & EscapeXml(txtPort.Text) & "</Port>")
+                outf.WriteLine("<MaxUsers>" & EscapeXml(txtMaxUsers.Text) & "</MaxUsers>")
+                outf.WriteLine("<AllowAnon>" & EscapeXml(cmbAllowAnon.Text) & "</AllowAnon>")
+                outf.WriteLine("<Greeting>" & EscapeXml(txtGreeting.Text) & "</Greeting>")
                 outf.WriteLine("</FTP>")
-                outf.WriteLine("<Newsfeed Enable=" & cmbNewsfeedEnable.Text & " Interval=" & txtNewsfeedInterval.Text & ">")
+                outf.WriteLine("<Newsfeed Enable=" & EscapeXml(cmbNewsfeedEnable.Text) & " Interval=" & EscapeXml(txtNewsfeedInterval.Text) & ">")
 
                 ' One URL element is written per list item, in list order. An empty list leaves
                 ' Newsfeed with no children.
@@ -59,23 +59,23 @@ Public Class frmConfigMaker
 
                 outf.WriteLine("</Newsfeed>")
                 outf.WriteLine("<Preference>")
-                outf.WriteLine("<Games AutoLaunch=" + cmbGamesAutolaunch.Text + "/>")
-                outf.WriteLine("<DVD AutoLaunch=" + cmbDvdAutolaunch.Text + ">" + txtDVDLocation.Text + "</DVD>")
-                outf.WriteLine("<AudioCD AutoLaunch=" + cmbAudioCDAutoLaunch.Text + ">" + txtAudioCDLocation.Text + "</AudioCD>")
-                outf.WriteLine("<Data AutoLaunch=" + cmbDataAutoLaunch.Text + "></Data>")
-                outf.WriteLine("<SoundVolume>" + txtSoundVolume.Text + "</SoundVolume>")
-                outf.WriteLine("<MusicVolume>" + txtMusicVolume.Text + "</MusicVolume>")
-                outf.WriteLine("<EnableSoundTrack Random=" + cmbRandomSoundTrack.Text + "  MusicPath=" + txtMusicPath.Text + ">" + cmbEnableSoundtrack.Text + "</EnableSoundTrack>")
-                outf.WriteLine("<UseFahrenheit>" + cmbUseFahrenheit.Text + "</UseFahrenheit>")
-                outf.WriteLine("<SNTP Synchronize=" + cmbSMTPSynchro.Text + ">" + txtSMTPAddress.Text + "</SNTP>")
-                outf.WriteLine("<Skin Path=" + txtSkinsPath.Text + "/>")
-                outf.WriteLine("<FanSpeed>" + txtFanSpeed.Text + "</FanSpeed>")
-                outf.WriteLine("<ScreenSaver Wait=" + txtScreensaverWait.Text + " Type=" + txtScreenSaverType.Text + ">")
-                outf.WriteLine("<Text>" + txtScreensaverText.Text + "</Text>")
+                outf.WriteLine("<Games AutoLaunch=" + EscapeXml(cmbGamesAutolaunch.Text) + "/>")
+                outf.WriteLine("<DVD AutoLaunch=" + EscapeXml(cmbDvdAutolaunch.Text) + ">" + EscapeXml(txtDVDLocation.Text) + "</DVD>")
+                outf.WriteLine("<AudioCD AutoLaunch=" + EscapeXml(cmbAudioCDAutoLaunch.Text) + ">" + EscapeXml(txtAudioCDLocation.Text) + "</AudioCD>")
+                outf.WriteLine("<Data AutoLaunch=" + EscapeXml(cmbDataAutoLaunch.Text) + "></Data>")
+                outf.WriteLine("<SoundVolume>" + EscapeXml(txtSoundVolume.Text) + "</SoundVolume>")
+                outf.WriteLine("<MusicVolume>" + EscapeXml(txtMusicVolume.Text) + "</MusicVolume>")
+                outf.WriteLine("<EnableSoundTrack Random=" + EscapeXml(cmbRandomSoundTrack.Text) + "  MusicPath=" + EscapeXml(txtMusicPath.Text) + ">" + EscapeXml(cmbEnableSoundtrack.Text) + "</EnableSoundTrack>")
+                outf.WriteLine("<UseFahrenheit>" + EscapeXml(cmbUseFahrenheit.Text) + "</UseFahrenheit>")
+                outf.WriteLine("<SNTP Synchronize=" + EscapeXml(cmbSMTPSynchro.Text) + ">" + EscapeXml(txtSMTPAddress.Text) + "</SNTP>")
+                outf.WriteLine("<Skin Path=" + EscapeXml(txtSkinsPath.Text) + "/>")
+                outf.WriteLine("<FanSpeed>" + EscapeXml(txtFanSpeed.Text) + "</FanSpeed>")
+                outf.WriteLine("<ScreenSaver Wait=" + EscapeXml(txtScreensaverWait.Text) + " Type=" + EscapeXml(txtScreenSaverType.Text) + ">")
+                outf.WriteLine("<Text>" + EscapeXml(txtScreensaverText.Text) + "</Text>")
                 outf.WriteLine("</ScreenSaver>")
-                outf.WriteLine("<AutoTurnOff>" + txtAutoTurnOff.Text + "</AutoTurnOff> ")
-                outf.WriteLine("<EnableDriveF>" + cmbEnableDriveF.Text + "</EnableDriveF>")
-                outf.WriteLine("<EnableDriveG>" + cmbEnableDriveG.Text + "</EnableDriveG>")
+                outf.WriteLine("<AutoTurnOff>" + EscapeXml(txtAutoTurnOff.Text) + "</AutoTurnOff> ")
+                outf.WriteLine("<EnableDriveF>" + EscapeXml(cmbEnableDriveF.Text) + "</EnableDriveF>")
+                outf.WriteLine("<EnableDriveG>" + EscapeXml(cmbEnableDriveG.Text) + "</EnableDriveG>")
 
                 outf.WriteLine("</Preference>")
                 outf.WriteLine("</Settings>")
@@ -92,4 +92,12 @@ Public Class frmConfigMaker
         End With
 
     End Sub
+
+    ''' <summary>
+    ''' Escapes &amp;, &lt; and &gt; for the file. Quote marks stay as typed, as the attribute
+    ''' boxes carry their own.
+    ''' </summary>
+    Private Function EscapeXml(ByVal text As String) As String
+        Return text.Replace("&", "&amp;").Replace("<", "&lt;").Replace(">", "&gt;")
+    End Function
 End Class
