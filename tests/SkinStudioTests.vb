@@ -198,6 +198,7 @@ Public Class SkinStudioTests
         End Using
 
         Assert.True(File.Exists("C:/UnleashXSkins/Mine/img0.png") And File.Exists("C:/UnleashXSkins/Mine/img1.png"))
+        Assert.Equal("Mine", studio.txtSName.Text)
         Assert.True(studio.txtSName.ReadOnly)
         Assert.Equal("<Image Opacity=""50"" Top=""6"" Left=""5"" Width=""70"" Height=""80"">img1.png</Image>", studio.lstImg.Items(1))
     End Sub
@@ -231,6 +232,13 @@ Public Class SkinStudioTests
             Click(studio.btnNfoFont)
         End Using
         Assert.Equal({menuFont, infoFont}, {studio.txtMenFont.Text, studio.txtNfoFont.Text})
+        Using answers As New Dialogs(Dialogs.FileName(picture, "Open"), Sub(f)
+                                                                            Dialogs.All(Of TextBox)(f).Single().Text = "Blue"
+                                                                            Dialogs.Press("OK")(f)
+                                                                        End Sub)
+            Click(studio.btnImg)
+            Click(studio.btnImgAdd)
+        End Using
 
         ' Close in the folder dialog makes nothing.
         Using answers As New Dialogs(Sub(f) DirectCast(f, frmSaveToDirectory).btnClose.PerformClick())
@@ -240,10 +248,13 @@ Public Class SkinStudioTests
         Dim target As String = Path.Combine(folder, "made", "Blue")
         Assert.False(Directory.Exists(target))
 
-        Using answers As New Dialogs(SaveTo(target))
-            Click(studio.btnMake)
-            Assert.Equal({"Type The Directory to save your skin to:: ", "Creation Successful!: Skin created successfully in " & target & "\ !"}, answers.Seen)
-        End Using
+        ' A second time into the same folder replaces the first.
+        For Each made As Integer In {1, 2}
+            Using answers As New Dialogs(SaveTo(target))
+                Click(studio.btnMake)
+                Assert.Equal({"Type The Directory to save your skin to:: ", "Creation Successful!: Skin created successfully in " & target & "\ !"}, answers.Seen)
+            End Using
+        Next
 
         Assert.Equal({"<Skin Name=""Blue"">", "<Information>", "<Author>UX TB Creators</Author>",
                       "<Copyright>" & Today.Year & " Skinned by Robin Sample</Copyright>", "<Version>1</Version>", "</Information>",
@@ -251,12 +262,13 @@ Public Class SkinStudioTests
                       "<Menu smooth=""False"" ShowArrows=""False"" ShowIcon=""False"" Rotate=""False"">",
                       "<Position left=""10"" Top=""20"" Width=""300"" Height=""200"" />",
                       "<Preview EnableAudio=""False"" left=""400"" Top=""30"" Width=""200"" Height=""150"" />",
-                      "<Font>menu.xpr</Font>", "</Menu>", "<Image Top=""60"" Left=""50"" width=""64"" Height=""64"" Source=""GameIcon""/>",
+                      "<Font>menu.xpr</Font>", "</Menu>",
+                      "<Image Opacity=""100"" Top=""0"" Left=""0"" Width=""0"" Height=""0"">img0.png</Image>", "<Image Top=""60"" Left=""50"" width=""64"" Height=""64"" Source=""GameIcon""/>",
                       "<Image Source=""GamePreview""/>", "</Main>", "<FileManager>", "<Background>fmbg.jpg</Background>", "</FileManager>",
                       "<LoadingScreen ShowInfo=""False"">", "<Background>ls.jpg</Background>", "</LoadingScreen>", "<ColorScheme>",
                       "<MENU_TEXTCOLOR>0xFF0000FF</MENU_TEXTCOLOR>", "<MENU_ACTIVETEXTCOLOR>0xFFFF8000</MENU_ACTIVETEXTCOLOR>",
                       "</ColorScheme>", "</Skin>"}, File.ReadAllLines(Path.Combine(target, "skin.xml")))
-        Assert.Equal({"bg.jpg", "info.xpr", "menu.xpr", "skin.xml"}, Directory.GetFiles(target).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
+        Assert.Equal({"bg.jpg", "img0.png", "info.xpr", "menu.xpr", "skin.xml"}, Directory.GetFiles(target).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f))
         Assert.Equal("menu", File.ReadAllText(Path.Combine(target, "menu.xpr")))
     End Sub
 
@@ -290,6 +302,14 @@ Public Class SkinStudioTests
 
         Assert.Equal(skin, File.ReadAllLines(Path.Combine(target, "skin.xml")))
         Assert.Equal({"info", "menu"}, {File.ReadAllText(Path.Combine(target, "info.xpr")), File.ReadAllText(Path.Combine(target, "menu.xpr"))})
+
+        ' Made again into the folder it was loaded from, its fonts stay as they are.
+        Using answers As New Dialogs(SaveTo(folder))
+            Click(studio.btnMake)
+            Assert.Equal(2, answers.Seen.Count)
+        End Using
+        Assert.Equal(skin, File.ReadAllLines(loaded))
+        Assert.Equal({"info", "menu"}, {File.ReadAllText(Path.Combine(folder, "info.xpr")), File.ReadAllText(Path.Combine(folder, "menu.xpr"))})
     End Sub
 
     <Fact>

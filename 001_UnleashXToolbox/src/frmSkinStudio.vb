@@ -74,6 +74,15 @@ Public Class frmSkinStudio
         ' "0000FF", so callers can prefix "0xFF" to get an opaque ARGB value.
         Return hexValue.PadLeft(6, "0"c)
     End Function
+    ''' <summary>
+    ''' Copies a file into the skin's folder over an earlier copy. A file that already is the
+    ''' target stays as it is: copying a file onto itself empties it under Mono.
+    ''' </summary>
+    Private Sub CopyToSkin(ByVal source As String, ByVal target As String)
+        If IO.Path.GetFullPath(source) <> IO.Path.GetFullPath(target) Then
+            IO.File.Copy(source, target, True)
+        End If
+    End Sub
     Public Sub btnMake_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMake.Click
         If txtSName.Text = "" Or txtAuthor.Text = "" Or txtVersion.Text = "" Then
             MsgBox("Please Enter Name, Version, And Author.", MsgBoxStyle.OKOnly, "Error")
@@ -93,24 +102,30 @@ Public Class frmSkinStudio
                 ' "1.5".
                 Version = CDbl(txtVersion.Text)
                 If IO.File.Exists(Application.StartupPath & "/temp/bg.jpg") Then
-                    ' File.Copy without an overwrite flag throws if the target already exists. The
-                    ' same applies to every copy in this block.
-                    IO.File.Copy(Application.StartupPath & "/temp/bg.jpg", SkinSavePath & "/bg.jpg")
+                    ' CopyToSkin replaces what an earlier Make Skin left in the folder. The same
+                    ' applies to every copy in this block.
+                    CopyToSkin(Application.StartupPath & "/temp/bg.jpg", SkinSavePath & "/bg.jpg")
                 End If
                 If IO.File.Exists(Application.StartupPath & "/temp/fmbg.jpg") Then
-                    IO.File.Copy(Application.StartupPath & "/temp/fmbg.jpg", SkinSavePath & "/fmbg.jpg")
+                    CopyToSkin(Application.StartupPath & "/temp/fmbg.jpg", SkinSavePath & "/fmbg.jpg")
                 End If
                 If IO.File.Exists(Application.StartupPath & "/temp/ls.jpg") Then
-                    IO.File.Copy(Application.StartupPath & "/temp/ls.jpg", SkinSavePath & "/ls.jpg")
+                    CopyToSkin(Application.StartupPath & "/temp/ls.jpg", SkinSavePath & "/ls.jpg")
                 End If
                 ' "null" means no font was chosen, and the font elements below are only written
                 ' when one was picked. bg.jpg, fmbg.jpg and ls.jpg are referenced whether or not
                 ' they were copied.
                 If menfont <> "null" And IO.File.Exists(menfont) Then
-                    IO.File.Copy(menfont, SkinSavePath & "/menu.xpr")
+                    CopyToSkin(menfont, SkinSavePath & "/menu.xpr")
                 End If
                 If NfoFont <> "null" And IO.File.Exists(NfoFont) Then
-                    IO.File.Copy(NfoFont, SkinSavePath & "/info.xpr")
+                    CopyToSkin(NfoFont, SkinSavePath & "/info.xpr")
+                End If
+                ' The images that Add copied under C:\UnleashXSkins\<SkinName> go with the skin.
+                If IO.Directory.Exists("C:/UnleashXSkins/" & SkinName) Then
+                    For Each imageFile As String In IO.Directory.GetFiles("C:/UnleashXSkins/" & SkinName)
+                        CopyToSkin(imageFile, SkinSavePath & "/" & IO.Path.GetFileName(imageFile))
+                    Next
                 End If
 
                 Dim SkinFile As IO.TextWriter
@@ -169,16 +184,17 @@ Public Class frmSkinStudio
 
     Public Sub btnImgAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImgAdd.Click
         If SkinName = "" Then
-            ' The name is fixed here and the name box is locked, so all later images land in the
-            ' same folder.
+            ' The name is fixed here, shown in the name box and locked there once given, so all
+            ' later images land in the same folder.
             SkinName = InputBox("Please enter a name for your skin.", "Name")
-            txtSName.ReadOnly = True
+            txtSName.Text = SkinName
+            txtSName.ReadOnly = SkinName <> ""
         End If
         If Not IO.Directory.Exists("C:/UnleashXSkins/") Then
             IO.Directory.CreateDirectory("C:/UnleashXSkins/")
         End If
-        ' Images are copied under C:\UnleashXSkins\<SkinName>, not into the folder picked when the
-        ' skin is made.
+        ' Images are copied under C:\UnleashXSkins\<SkinName>; Make Skin copies them on into the
+        ' folder picked then.
         If Not IO.Directory.Exists("C:/UnleashXSkins/" & SkinName) Then
             IO.Directory.CreateDirectory("C:/UnleashXSkins/" & SkinName)
         End If
