@@ -9,4 +9,9 @@ Public Class frmAbout
         ' ActiveSkinPath must end with a separator; a missing file makes FromFile throw here.
         Me.BackgroundImage = System.Drawing.Image.FromFile(ActiveSkinPath & "AboutDialog.jpg")
     End Sub
+
+    ''' <summary>Lets go of the skin's file when the window closes.</summary>
+    Public Sub frmAbout_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Me.BackgroundImage.Dispose()
+    End Sub
 End Class

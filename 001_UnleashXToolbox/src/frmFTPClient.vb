@@ -676,9 +676,9 @@ Public Class frmFTPClient
     Public Sub m_ftpClient_MultipleFileTransferError(ByVal sender As Object, ByVal e As Xceed.Ftp.MultipleFileTransferErrorEventArgs) Handles m_ftpClient.MultipleFileTransferError
 
         Dim errorText As String = "An error occured while "
-        ' The wording is chosen from the client state. Only ReceivingFile uses the receive text
-        ' with the remote name; every other state is reported as a send with the local name.
-        If m_ftpClient.State = FtpClientState.ReceivingFile Then
+        ' The wording is chosen from the client state. The two receiving states use the receive
+        ' text with the remote name; every other state is reported as a send with the local name.
+        If m_ftpClient.State = FtpClientState.ReceivingFile Or m_ftpClient.State = FtpClientState.ReceivingMultipleFiles Then
             If e.RemoteItemType = FtpItemType.Folder Then
                 errorText &= "receiving the folder '" & e.RemoteItemName & "'."
             Else
@@ -1599,21 +1599,24 @@ Public Class frmFTPClient
     ' Send the specified folder to the ftp server
     Private Function SendMultipleFiles(ByVal folder As AbstractFolder) As Boolean
 
+        Dim currentFolder As String = Nothing
         Try
             ' A remote folder of the same name is created first. Errors from that are ignored, so
             ' an existing folder is reused.
             CreateRemoteFolder(folder.Name)
             ' The current folder is remembered so the following selected items go to the original
             ' folder rather than into this one.
-            Dim currentFolder As String = m_ftpClient.GetCurrentFolder
-            ChangeRemoteFolderTo(folder.Name)
+            currentFolder = m_ftpClient.GetCurrentFolder
+            ' ChangeRemoteFolderTo has shown its error; nothing is sent into the wrong folder.
+            If Not ChangeRemoteFolderTo(folder.Name) Then Return False
             m_ftpClient.SendMultipleFiles(folder.FullName & "*", True, True)
             ' Restoring the folder keeps later items in the loop relative to the folder shown in
-            ' the remote tree.
+            ' the remote tree; a failed send restores it too.
             ChangeRemoteFolderTo(currentFolder)
             Return True
         Catch ex As Exception
             MessageBox.Show(Me, ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            If currentFolder IsNot Nothing AndAlso m_ftpClient.Connected Then ChangeRemoteFolderTo(currentFolder)
             Return False
         End Try
 

@@ -70,7 +70,7 @@ Partial Class frmFTPConnect
         Me.txtPort.BackColor = System.Drawing.Color.WhiteSmoke
         Me.txtPort.ForeColor = System.Drawing.Color.Red
         Me.txtPort.Location = New System.Drawing.Point(248, 32)
-        Me.txtPort.Maximum = New Decimal(New Integer() {65536, 0, 0, 0})
+        Me.txtPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.txtPort.Name = "txtPort"
         Me.txtPort.TabIndex = 20
         '

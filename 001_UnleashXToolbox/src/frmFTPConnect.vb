@@ -10,7 +10,7 @@ Public Class frmFTPConnect
 
     Public Overloads Function ShowDialog(ByVal owner As IWin32Window, ByRef hostAddress As String, ByRef hostPort As Integer, ByRef anonymousConnection As Boolean, ByRef userName As String, ByRef password As String, ByVal userInfoOnly As Boolean) As DialogResult
         txtHostAddress.Text = hostAddress
-        ' NumericUpDown throws if hostPort is outside 0 to 65536, so the caller must pass a port
+        ' NumericUpDown throws if hostPort is outside 0 to 65535, so the caller must pass a port
         ' in that range.
         txtPort.Value = hostPort
         ' Setting Checked runs chkAnonymous_CheckedChanged when the value changes. The name and
@@ -41,6 +41,11 @@ Public Class frmFTPConnect
     Public Sub frmFTPConnect_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' ActiveSkinPath is joined to the file name directly, so it must end with a separator.
         imgLogo.Image = System.Drawing.Image.FromFile(ActiveSkinPath & "logo.jpg")
+    End Sub
+
+    ''' <summary>Each dialog is made for one showing: its logo file is let go when it closes.</summary>
+    Public Sub frmFTPConnect_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        imgLogo.Image.Dispose()
     End Sub
 
     Public Sub chkAnonymous_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkAnonymous.CheckedChanged

@@ -16,6 +16,13 @@ Public Class frmOptions
             lstSkins.Items.Add(System.IO.Path.GetFileName(skinFolder))
         Next
     End Sub
+
+    ''' <summary>
+    ''' Lets go of the logo file when the window closes.
+    ''' </summary>
+    Sub frmOptions_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Me.imgLogo.Image.Dispose()
+    End Sub
 #End Region
 
 #Region "Button events"
