@@ -257,7 +257,7 @@ Public Class SkinStudioTests
         Next
 
         Assert.Equal({"<Skin Name=""Blue"">", "<Information>", "<Author>UX TB Creators</Author>",
-                      "<Copyright>" & Today.Year & " Skinned by Robin Sample</Copyright>", "<Version>1</Version>", "</Information>",
+                      "<Copyright>" & Today.Year & " Skinned by UX TB Creators</Copyright>", "<Version>1</Version>", "</Information>",
                       "<Main globe=""False"" Orb=""False"">", "<InfoFont>info.xpr</InfoFont>", "<Background EnableAudio=""True"">bg.jpg</Background>",
                       "<Menu smooth=""False"" ShowArrows=""False"" ShowIcon=""False"" Rotate=""False"">",
                       "<Position left=""10"" Top=""20"" Width=""300"" Height=""200"" />",
@@ -275,7 +275,7 @@ Public Class SkinStudioTests
     <Fact>
     Public Sub LoadSkinThenMakeSkinWritesTheSameSkin()
         Dim skin As String() = {"<Skin Name=""Loaded"">", "<Information>", "<Author>Someone</Author>",
-                                "<Copyright>" & Today.Year & " Skinned by Robin Sample</Copyright>", "<Version>2.5</Version>", "</Information>",
+                                "<Copyright>" & Today.Year & " Skinned by Someone</Copyright>", "<Version>2.5</Version>", "</Information>",
                                 "<Main globe=""True"" Orb=""False"">", "<InfoFont>info.xpr</InfoFont>", "<Background EnableAudio=""False"">bg.jpg</Background>",
                                 "<Menu smooth=""True"" ShowArrows=""False"" ShowIcon=""True"" Rotate=""True"">",
                                 "<Position left=""1"" Top=""2"" Width=""3"" Height=""4"" />",

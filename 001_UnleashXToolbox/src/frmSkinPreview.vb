@@ -103,8 +103,10 @@ Public Class frmSkinPreview
         ' 250. Label and box are drawn in the picture box's own coordinates, over the place that
         ' recIcon covers on screen. Nothing drawn here survives a repaint.
         Dim recDraw As Rectangle = Me.imgPreview.RectangleToClient(Me.recIcon)
-        Me.imgPreview.CreateGraphics.DrawString("Game Icon", New Font("Arial", 12), New SolidBrush(Color.White), CInt(recDraw.X - (recDraw.Width / 2)), CInt(recDraw.Y - recDraw.Height / 2))
-        Me.imgPreview.CreateGraphics.DrawRectangle(New Pen(Color.Black), recDraw)
+        Using g As Graphics = Me.imgPreview.CreateGraphics, f As New Font("Arial", 12)
+            g.DrawString("Game Icon", f, Brushes.White, CInt(recDraw.X - (recDraw.Width / 2)), CInt(recDraw.Y - recDraw.Height / 2))
+            g.DrawRectangle(Pens.Black, recDraw)
+        End Using
     End Sub
 
 
@@ -112,7 +114,9 @@ Public Class frmSkinPreview
 
 #Region "Draw Text"
     Sub DrawText(ByVal Text As String, ByVal Brush As Brush, ByVal X As Integer, ByVal Y As Integer)
-        Me.imgPreview.CreateGraphics.DrawString(Text, New Font("Arial", 12), Brush, X, Y)
+        Using g As Graphics = Me.imgPreview.CreateGraphics, f As New Font("Arial", 12)
+            g.DrawString(Text, f, Brush, X, Y)
+        End Using
     End Sub
 
 #End Region
@@ -126,8 +130,10 @@ Public Class frmSkinPreview
         recPreviewVideo.Y = recSelector.Y
 
         Dim recDraw As Rectangle = Me.imgPreview.RectangleToClient(Me.recPreviewVideo)
-        Me.imgPreview.CreateGraphics.DrawString("Preview Video", New Font("Arial", 12), New SolidBrush(Color.White), CInt(recDraw.X - (recDraw.Width / 2)), CInt(recDraw.Y - recDraw.Height / 2))
-        Me.imgPreview.CreateGraphics.DrawRectangle(New Pen(Color.Black), recDraw)
+        Using g As Graphics = Me.imgPreview.CreateGraphics, f As New Font("Arial", 12)
+            g.DrawString("Preview Video", f, Brushes.White, CInt(recDraw.X - (recDraw.Width / 2)), CInt(recDraw.Y - recDraw.Height / 2))
+            g.DrawRectangle(Pens.Black, recDraw)
+        End Using
     End Sub
 
 

@@ -39,7 +39,7 @@ Public Class frmSkinStudio
         If txtPosX.Text <> "" And txtPosY.Text <> "" And txtHex.Text <> "" And txtText.Text <> "" And ComboBox1.Text <> "" Then
             frmSkinPreview.DefInstance.DrawText(txtText.Text, txtBrush, CInt(txtPosX.Text), CInt(txtPosY.Text))
             ' This string is the exact line btnMake_Click later writes into skin.xml.
-            lstItems.Items.Add("<Text Left=" & Chr(34) & txtPosX.Text & Chr(34) & " Top=" & Chr(34) & txtPosY.Text & Chr(34) & " Align=" & Chr(34) & ComboBox1.Text & Chr(34) & " Color=" & Chr(34) & txtHex.Text & Chr(34) & " Source=" & Chr(34) & txtText.Text & Chr(34) & "></Text>")
+            lstItems.Items.Add("<Text Left=" & Chr(34) & txtPosX.Text & Chr(34) & " Top=" & Chr(34) & txtPosY.Text & Chr(34) & " Align=" & Chr(34) & ComboBox1.Text & Chr(34) & " Color=" & Chr(34) & txtHex.Text & Chr(34) & " Source=" & Chr(34) & System.Security.SecurityElement.Escape(txtText.Text) & Chr(34) & "></Text>")
         Else
             MsgBox("You must give the position, color, and string", MsgBoxStyle.OKOnly, "Missing Information")
         End If
@@ -130,10 +130,10 @@ Public Class frmSkinStudio
 
                 Dim SkinFile As IO.TextWriter
                 SkinFile = IO.File.CreateText(SkinSavePath & "/skin.xml")
-                SkinFile.WriteLine("<Skin Name=" & Chr(34) & SkinName & Chr(34) & ">")
+                SkinFile.WriteLine("<Skin Name=" & Chr(34) & System.Security.SecurityElement.Escape(SkinName) & Chr(34) & ">")
                 SkinFile.WriteLine("<Information>")
-                SkinFile.WriteLine("<Author>" & Author & "</Author>")
-                SkinFile.WriteLine("<Copyright>" & Year(Date.Today) & " Skinned by Robin Sample</Copyright>")
+                SkinFile.WriteLine("<Author>" & System.Security.SecurityElement.Escape(Author) & "</Author>")
+                SkinFile.WriteLine("<Copyright>" & Year(Date.Today) & " Skinned by " & System.Security.SecurityElement.Escape(Author) & "</Copyright>")
                 SkinFile.WriteLine("<Version>" & Version & "</Version>")
                 SkinFile.WriteLine("</Information>")
                 ' Checked is concatenated in its string form, so these attributes come out as
@@ -225,8 +225,8 @@ Public Class frmSkinStudio
     End Sub
     Public Sub btnMenPos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMenPos.Click
         ' Position comes from the shared X/Y boxes and size from W/H. Only a positive width and
-        ' height are accepted.
-        If CDbl(txtH.Text) > 0 And CDbl(txtW.Text) > 0 Then
+        ' height are accepted; an empty box counts as 0.
+        If Val(txtH.Text) > 0 And Val(txtW.Text) > 0 Then
             MenPosX = CInt(txtPosX.Text)
             MenPosY = CInt(txtPosY.Text)
             MenWidth = CInt(txtW.Text)
@@ -258,13 +258,14 @@ Public Class frmSkinStudio
     Public Sub btnFileM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFileM.Click
         ofdSkin.Filter = "PNG Images|*.png|JPG Images|*.jpg"
         If ofdSkin.ShowDialog = DialogResult.OK Then
-            Dim OpenFM As New Bitmap(ofdSkin.FileName)
-            OpenFM.Save(Application.StartupPath & "/temp/fmbg.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Using OpenFM As New Bitmap(ofdSkin.FileName)
+                OpenFM.Save(Application.StartupPath & "/temp/fmbg.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
         End If
     End Sub
 
     Public Sub btnVidPos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVidPos.Click
-        If CDbl(txtH.Text) > 0 And CDbl(txtW.Text) > 0 Then
+        If Val(txtH.Text) > 0 And Val(txtW.Text) > 0 Then
             VidPosX = CInt(txtPosX.Text)
             VidPosY = CInt(txtPosY.Text)
             lblVidPos1.Text = "Posistion: " & lblCurPos2.Text
@@ -289,7 +290,7 @@ Public Class frmSkinStudio
     End Sub
 
     Public Sub btnIconPos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIconPos.Click
-        If CDbl(txtH.Text) > 0 And CDbl(txtW.Text) > 0 Then
+        If Val(txtH.Text) > 0 And Val(txtW.Text) > 0 Then
             iconposx = CInt(txtPosX.Text)
             iconposy = CInt(txtPosY.Text)
             lbliconpos1.Text = "Posistion: " & lblcurpos3.Text
@@ -319,10 +320,12 @@ Public Class frmSkinStudio
     Public Sub btnBGImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBGImage.Click
         ofdSkin.Filter = "PNG Images|*.png|JPG Images|*.jpg"
         If ofdSkin.ShowDialog = DialogResult.OK Then
-            Dim OpenBG As New Bitmap(ofdSkin.FileName)
+            Dim OpenBG As Image
             ' Scales to 640x480, the same range the position and size boxes are clamped to. File
             ' manager and loading images are saved at their original size.
-            OpenBG = OpenBG.GetThumbnailImage(640, 480, Nothing, Nothing)
+            Using Original As New Bitmap(ofdSkin.FileName)
+                OpenBG = Original.GetThumbnailImage(640, 480, Nothing, Nothing)
+            End Using
             OpenBG.Save(Application.StartupPath & "/temp/bg.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
             frmSkinPreview.DefInstance.imgPreview.Image = OpenBG
         End If
@@ -330,7 +333,7 @@ Public Class frmSkinStudio
     Dim imgy As Integer, imgx As Integer, imgh As Integer, imgw As Integer
 
     Public Sub btnImgPos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImgPos.Click
-        If CDbl(txtH.Text) > 0 And CDbl(txtW.Text) > 0 Then
+        If Val(txtH.Text) > 0 And Val(txtW.Text) > 0 Then
             imgy = CInt(txtPosY.Text)
             imgx = CInt(txtPosX.Text)
             imgh = CInt(txtH.Text)
@@ -342,8 +345,9 @@ Public Class frmSkinStudio
     Public Sub btnLoading_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoading.Click
         ofdSkin.Filter = "PNG Images|*.png|JPG Images|*.jpg"
         If ofdSkin.ShowDialog = DialogResult.OK Then
-            Dim OpenBG As New Bitmap(ofdSkin.FileName)
-            OpenBG.Save(Application.StartupPath & "/temp/ls.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            Using OpenBG As New Bitmap(ofdSkin.FileName)
+                OpenBG.Save(Application.StartupPath & "/temp/ls.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+            End Using
         End If
     End Sub
 
@@ -476,7 +480,7 @@ Public Class frmSkinStudio
                             VidWidth = CInt(XR.GetAttribute("Width"))
                             VidHeight = CInt(XR.GetAttribute("Height"))
                         Case "Text"
-                            lstItems.Items.Add("<Text Left=" & Chr(34) & XR.GetAttribute("Left") & Chr(34) & " Top=" & Chr(34) & XR.GetAttribute("Top") & Chr(34) & " Align=" & Chr(34) & XR.GetAttribute("Align") & Chr(34) & " Color=" & Chr(34) & XR.GetAttribute("Color") & Chr(34) & " Source=" & Chr(34) & XR.GetAttribute("Source") & Chr(34) & "></Text>")
+                            lstItems.Items.Add("<Text Left=" & Chr(34) & XR.GetAttribute("Left") & Chr(34) & " Top=" & Chr(34) & XR.GetAttribute("Top") & Chr(34) & " Align=" & Chr(34) & XR.GetAttribute("Align") & Chr(34) & " Color=" & Chr(34) & XR.GetAttribute("Color") & Chr(34) & " Source=" & Chr(34) & System.Security.SecurityElement.Escape(XR.GetAttribute("Source")) & Chr(34) & "></Text>")
                         Case "Image"
                             If XR.GetAttribute("Source") = "GameIcon" Then
                                 iconposx = CInt(XR.GetAttribute("Left"))
