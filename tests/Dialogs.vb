@@ -48,9 +48,14 @@ Public Class Dialogs
         Return Sub(f) All(Of Button)(f).First(Function(b) b.Text = text).PerformClick()
     End Function
 
-    ''' <summary>Types a path into a file dialog's name box and clicks Save or Open.</summary>
+    ''' <summary>
+    ''' Types a path into a file dialog's name box and clicks Save or Open, after a moment, as a
+    ''' user would: Mono's file dialog hangs when it closes while it still makes the thumbnails
+    ''' of the pictures it lists.
+    ''' </summary>
     Public Shared Function FileName(ByVal path As String, Optional ByVal button As String = "Save") As Action(Of Form)
         Return Sub(f)
+                   Pump(300)
                    NameBox(f).Text = path
                    Press(button)(f)
 

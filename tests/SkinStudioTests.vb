@@ -249,7 +249,7 @@ Public Class SkinStudioTests
         Assert.False(Directory.Exists(target))
 
         ' A second time into the same folder replaces the first.
-        For Each made As Integer In {1, 2}
+        For i As Integer = 1 To 2
             Using answers As New Dialogs(SaveTo(target))
                 Click(studio.btnMake)
                 Assert.Equal({"Type The Directory to save your skin to:: ", "Creation Successful!: Skin created successfully in " & target & "\ !"}, answers.Seen)
