@@ -152,7 +152,7 @@ Public Class SkinStudioTests
         Assert.Equal("0xFF0000FF", studio.txtHex.Text)
         Assert.Equal(Color.Blue.ToArgb(), studio.txtColor.BackColor.ToArgb())
         SetArea(30, 40, 0, 0)
-        studio.ComboBox1.Text = "Center"
+        studio.cmbAlign.Text = "Center"
         studio.txtPosX.Text = ""
         Using answers As New Dialogs()
             Click(studio.btnAdd)

@@ -41,7 +41,7 @@ Partial Class frmSkinStudio
 
         Me.btnAdd = New System.Windows.Forms.Button
 
-        Me.ComboBox1 = New System.Windows.Forms.ComboBox
+        Me.cmbAlign = New System.Windows.Forms.ComboBox
 
         Me.lblText = New System.Windows.Forms.Label
 
@@ -298,17 +298,17 @@ Partial Class frmSkinStudio
         Me.btnAdd.TabIndex = 9
         Me.btnAdd.Text = "Add Item"
         '
-        'ComboBox1
+        'cmbAlign
         '
-        Me.ComboBox1.AllowDrop = True
-        Me.ComboBox1.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.ComboBox1.ForeColor = System.Drawing.Color.Red
-        Me.ComboBox1.Items.AddRange(New Object() {"Left", "Center", "Right"})
-        Me.ComboBox1.Location = New System.Drawing.Point(88, 160)
-        Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(112, 24)
-        Me.ComboBox1.TabIndex = 10
-        Me.ComboBox1.Text = "Left"
+        Me.cmbAlign.AllowDrop = True
+        Me.cmbAlign.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.cmbAlign.ForeColor = System.Drawing.Color.Red
+        Me.cmbAlign.Items.AddRange(New Object() {"Left", "Center", "Right"})
+        Me.cmbAlign.Location = New System.Drawing.Point(88, 160)
+        Me.cmbAlign.Name = "cmbAlign"
+        Me.cmbAlign.Size = New System.Drawing.Size(112, 24)
+        Me.cmbAlign.TabIndex = 10
+        Me.cmbAlign.Text = "Left"
         '
         'lblText
         '
@@ -779,7 +779,7 @@ Partial Class frmSkinStudio
         'tpText
         '
         Me.tpText.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.tpText.Controls.Add(Me.ComboBox1)
+        Me.tpText.Controls.Add(Me.cmbAlign)
         Me.tpText.Controls.Add(Me.txtText)
         Me.tpText.Controls.Add(Me.txtColor)
         Me.tpText.Controls.Add(Me.btnDelete)
@@ -1149,7 +1149,7 @@ Partial Class frmSkinStudio
     Friend WithEvents tpMenu As System.Windows.Forms.TabPage
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents lblPos As System.Windows.Forms.Label
-    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbAlign As System.Windows.Forms.ComboBox
     Friend WithEvents btnMenPos As System.Windows.Forms.Button
     Friend WithEvents btnFileM As System.Windows.Forms.Button
     Friend WithEvents lblText As System.Windows.Forms.Label

@@ -1,8 +1,8 @@
 Public Class frmSkinStudio
     Private Shared m_vb6FormDefInstance As frmSkinStudio
     Private Shared m_InitializingDefInstance As Boolean
-    Public Shared txtFont = New Object
-    Public Shared txtBrush As New SolidBrush(System.Drawing.Color.White)
+    Public Shared textFont = New Object
+    Public Shared textBrush As New SolidBrush(System.Drawing.Color.White)
     Dim pix As Integer = 0
 
     Public Sub New()
@@ -36,10 +36,10 @@ Public Class frmSkinStudio
     Public Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         ' txtHex is only filled by btnColor_Click, so a color must be picked before any item can
         ' be added.
-        If txtPosX.Text <> "" And txtPosY.Text <> "" And txtHex.Text <> "" And txtText.Text <> "" And ComboBox1.Text <> "" Then
-            frmSkinPreview.DefInstance.DrawText(txtText.Text, txtBrush, CInt(txtPosX.Text), CInt(txtPosY.Text))
+        If txtPosX.Text <> "" And txtPosY.Text <> "" And txtHex.Text <> "" And txtText.Text <> "" And cmbAlign.Text <> "" Then
+            frmSkinPreview.DefInstance.DrawText(txtText.Text, textBrush, CInt(txtPosX.Text), CInt(txtPosY.Text))
             ' This string is the exact line btnMake_Click later writes into skin.xml.
-            lstItems.Items.Add("<Text Left=" & Chr(34) & txtPosX.Text & Chr(34) & " Top=" & Chr(34) & txtPosY.Text & Chr(34) & " Align=" & Chr(34) & ComboBox1.Text & Chr(34) & " Color=" & Chr(34) & txtHex.Text & Chr(34) & " Source=" & Chr(34) & System.Security.SecurityElement.Escape(txtText.Text) & Chr(34) & "></Text>")
+            lstItems.Items.Add("<Text Left=" & Chr(34) & txtPosX.Text & Chr(34) & " Top=" & Chr(34) & txtPosY.Text & Chr(34) & " Align=" & Chr(34) & cmbAlign.Text & Chr(34) & " Color=" & Chr(34) & txtHex.Text & Chr(34) & " Source=" & Chr(34) & System.Security.SecurityElement.Escape(txtText.Text) & Chr(34) & "></Text>")
         Else
             MsgBox("You must give the position, color, and string", MsgBoxStyle.OKOnly, "Missing Information")
         End If
@@ -218,9 +218,9 @@ Public Class frmSkinStudio
         ' so the fields are refreshed with it.
         cdSkin.ShowDialog()
         txtColor.BackColor = cdSkin.Color
-        ' txtBrush is shared and is what btnAdd_Click passes to the preview, so this sets the
+        ' textBrush is shared and is what btnAdd_Click passes to the preview, so this sets the
         ' color of text drawn afterwards.
-        txtBrush.Color = cdSkin.Color
+        textBrush.Color = cdSkin.Color
         txtHex.Text = "0xFF" & VBHexColor(cdSkin.Color.R, cdSkin.Color.G, cdSkin.Color.B)
     End Sub
     Public Sub btnMenPos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMenPos.Click
