@@ -1302,7 +1302,7 @@ Public Class frmFTPClient
         End If
 
         ' Folders have no AbstractFile, so their size cell stays empty.
-        If Not (localFile Is Nothing) = True Then
+        If localFile IsNot Nothing Then
             newListViewItem.SubItems.Add(FormatSize(localFile.Size))
         Else
             newListViewItem.SubItems.Add("")
@@ -1323,8 +1323,8 @@ Public Class frmFTPClient
 
         newTreeNode.Text = localItem.Name
         newTreeNode.Tag = localItem
-        newTreeNode.ImageIndex = 0
-        newTreeNode.SelectedImageIndex = 1
+        newTreeNode.ImageIndex = enumFtpItemIcon.ClosedFolder
+        newTreeNode.SelectedImageIndex = enumFtpItemIcon.OpenedFolder
 
         ' Add the new item to the parent node
         parentNode.Nodes.Add(newTreeNode)
@@ -1423,8 +1423,8 @@ Public Class frmFTPClient
             ' Drive nodes keep the drive string as Tag, while folder nodes keep a FileSystemItem.
             ' LoadLocalFolderContent reads both through Tag.ToString.
             driveTreeNode.Tag = drive
-            driveTreeNode.ImageIndex = 0
-            driveTreeNode.SelectedImageIndex = 1
+            driveTreeNode.ImageIndex = enumFtpItemIcon.ClosedFolder
+            driveTreeNode.SelectedImageIndex = enumFtpItemIcon.OpenedFolder
             trvLocalDir.Nodes.Add(driveTreeNode)
             ' Only "C:\" is preselected, and the selection raises AfterSelect, which loads it.
             ' Without such a drive, nothing is selected at start.

@@ -60,9 +60,9 @@ Public Class frmSkinPreview
 
         ' Maps the cursor's point in the box to image pixels: with a 640-wide image in a 480-wide
         ' box, a 120-pixel offset gives 160.
-        Me.ImageX = (CDbl(Me.imgPreview.Image.Width) / CDbl(Me.imgPreview.Width)) * Me.imgPreview.PointToClient(MousePosition).X
+        Me.ImageX = (Me.imgPreview.Image.Width / Me.imgPreview.Width) * Me.imgPreview.PointToClient(MousePosition).X
 
-        Me.ImageY = (CDbl(Me.imgPreview.Image.Height) / CDbl(Me.imgPreview.Height)) * Me.imgPreview.PointToClient(MousePosition).Y
+        Me.ImageY = (Me.imgPreview.Image.Height / Me.imgPreview.Height) * Me.imgPreview.PointToClient(MousePosition).Y
 
         ttMousePos.SetToolTip(Me.imgPreview, "X: " & Me.ImageX & " Y: " & Me.ImageY)
 

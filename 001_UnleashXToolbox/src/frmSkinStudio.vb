@@ -69,7 +69,7 @@ Public Class frmSkinStudio
     Public Function VBHexColor(ByVal r As Long, ByVal g As Long, ByVal b As Long) As String
         ' Packs the channels as 0xRRGGBB. For r=255, g=128, b=0 this is 255*65536 + 128*256 + 0 =
         ' 16744448, which Hex turns into "FF8000".
-        Dim hexValue As String = Hex(CStr((b + (256 * (g + (256 * r))))))
+        Dim hexValue As String = Hex(b + (256 * (g + (256 * r))))
         ' Hex drops leading zeros, so pure blue (0,0,255) gives just "FF". Padding restores
         ' "0000FF", so callers can prefix "0xFF" to get an opaque ARGB value.
         Return hexValue.PadLeft(6, "0"c)
